@@ -17,7 +17,14 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.WindowsApplication1.Form2
+            Select Case If(Me.CommandLineArgs.Count > 0, Me.CommandLineArgs(0), "")
+                Case "Form1"
+                    Me.MainForm = Global.WindowsApplication1.Form1
+                Case "frmPRINT"
+                    Me.MainForm = Global.WindowsApplication1.frmPRINT
+                Case Else
+                    Me.MainForm = Global.WindowsApplication1.Form2
+            End Select
         End Sub
     End Class
 End Namespace

@@ -20,7 +20,7 @@ Public Class Form1Tests
 
         Dim lines As String() = {}
         For wait As Integer = 1 To 60
-            For Each pdf As String In Directory.GetFiles(folder, "*.pdf").Except(before)
+            For Each pdf As String In If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf"), {}).Except(before)
                 Using pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                     lines = pdftotext.StandardOutput.ReadToEnd().Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).Where(Function(l) l.Trim() <> "").ToArray()
                 End Using

@@ -80,6 +80,7 @@ Public Class Form1
 
 
         Next k
+        font.Dispose()
     End Sub
 
     Private Sub E40()

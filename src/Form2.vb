@@ -70,6 +70,7 @@ Public Class Form2
                 e.Graphics.DrawString(DataGridView1.Item(c, r).Value, FontDialog1.Font, Brushes.Black, (((c + 1) * iSmallPd) - (iSmallPd / 2)), (((r + 1) * iSmallIn) - (iSmallIn / 2)), sf)
             Next
         Next
+        sf.Dispose()
     End Sub
 
     Private Sub btnPREWIEV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPREWIEV.Click

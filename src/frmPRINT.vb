@@ -92,6 +92,8 @@ Public Class frmPRINT
 
             e.Graphics.DrawString("Errore!", fFont, Brushes.Black, (w / 2), (h / 2), sf)
         End If
+        fFont.Dispose()
+        sf.Dispose()
     End Sub
 
 End Class

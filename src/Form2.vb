@@ -31,7 +31,7 @@ Public Class Form2
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFONT.Click
+    Private Sub btnFONT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFONT.Click
         FontDialog1.ShowDialog()
     End Sub
 

@@ -51,8 +51,8 @@ Public Class Form2
         Dim nROWS As Integer = DataGridView1.RowCount
         Dim h As Integer
         Dim w As Integer
-        Dim iSmallIn As Integer
-        Dim iSmallPd As Integer
+        Dim iLabelHeight As Integer
+        Dim iLabelWidth As Integer
         Dim sf As New StringFormat()
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
@@ -62,12 +62,12 @@ Public Class Form2
         ' The paper is split into equal cells and each string is centred in its own cell. For
         ' example, a width of 850 over 3 columns gives 283, with centres at 141.5, 424.5 and
         ' 707.5.
-        iSmallPd = CInt(w / nCOLS)
-        iSmallIn = CInt(h / nROWS)
+        iLabelWidth = CInt(w / nCOLS)
+        iLabelHeight = CInt(h / nROWS)
 
         For c As Integer = 0 To nCOLS - 1
             For r As Integer = 0 To nROWS - 1
-                e.Graphics.DrawString(DataGridView1.Item(c, r).Value, FontDialog1.Font, Brushes.Black, (((c + 1) * iSmallPd) - (iSmallPd / 2)), (((r + 1) * iSmallIn) - (iSmallIn / 2)), sf)
+                e.Graphics.DrawString(DataGridView1.Item(c, r).Value, FontDialog1.Font, Brushes.Black, (((c + 1) * iLabelWidth) - (iLabelWidth / 2)), (((r + 1) * iLabelHeight) - (iLabelHeight / 2)), sf)
             Next
         Next
         sf.Dispose()

@@ -59,8 +59,8 @@ Public Class frmPRINT
         Dim iLabelsPerPageY As Integer
         Dim h As Integer
         Dim w As Integer
-        Dim iSmallIn As Integer
-        Dim iSmallPd As Integer
+        Dim iLabelHeight As Integer
+        Dim iLabelWidth As Integer
         Dim sf As New StringFormat()
         sf.Alignment = StringAlignment.Center
         sf.LineAlignment = StringAlignment.Center
@@ -72,8 +72,8 @@ Public Class frmPRINT
         h = pdLABELS.DefaultPageSettings.PaperSize.Height
         ' Assigning to an Integer rounds the result, so 827 / 5 = 165.4 becomes 165 and 1100 / 8 =
         ' 137.5 becomes 138.
-        iSmallPd = w / iLabelsPerPageX
-        iSmallIn = h / iLabelsPerPageY
+        iLabelWidth = w / iLabelsPerPageX
+        iLabelHeight = h / iLabelsPerPageY
 
         ' If the array size no longer matches the page grid, an error text is printed instead of
         ' the fields.
@@ -83,7 +83,7 @@ Public Class frmPRINT
             ' 6 starts the second printed row.
             For y As Integer = 1 To iLabelsPerPageY
                 For x As Integer = 1 To iLabelsPerPageX
-                    e.Graphics.DrawString(myLabels(iControlCount).Text, fFont, Brushes.Black, (x * iSmallPd - iSmallPd / 2), (y * iSmallIn - iSmallIn / 2), sf)
+                    e.Graphics.DrawString(myLabels(iControlCount).Text, fFont, Brushes.Black, (x * iLabelWidth - iLabelWidth / 2), (y * iLabelHeight - iLabelHeight / 2), sf)
                     iControlCount += 1
                 Next
             Next

@@ -25,8 +25,8 @@ Public Class Form1
         ev.Graphics.PageUnit = GraphicsUnit.Millimeter
         Dim font As Font = New Font("Arial", 10, FontStyle.Regular)
         Dim k, c As Integer
-        Dim y, x, z As Single
-        Dim spX As Integer, spY As Single
+        Dim z As Single
+        Dim spX As Integer
 
 
         ' Only passes 5, 10 and 15 draw anything: rows one to three at 15, 30 and 45 mm.
